@@ -277,9 +277,9 @@ Public Class mainForm
                 End If
             Case "SNI"
                 If separated_string(1) = "OK" Then
-                    lblStatus.Text = "New settings enabled...Please reconnect"
-                    ' The label asks for a reconnect, and the current socket is closed right away.
+                    ' The current socket is closed right away, and the label then asks for a reconnect.
                     btnDisconnect.PerformClick()
+                    lblStatus.Text = "New settings enabled...Please reconnect"
                 End If
 
             Case "SIT" 'set MB timeout

@@ -31,7 +31,7 @@ Public Class DeviceStub
     ''' <summary>
     ''' The replies to one command, without their terminators.
     ''' </summary>
-    Public Function Answer(ByVal command As String) As List(Of String)
+    Public Overridable Function Answer(ByVal command As String) As List(Of String)
         Dim fields() As String = command.Split("_"c)
         Dim code As String = fields(0)
         Dim text As String = If(command.Length > code.Length, command.Substring(code.Length + 1), "")

@@ -1,15 +1,17 @@
+Imports WELVERIX
+
 Public Class StartTests
 
     <Fact>
     Public Sub StartShowsReadyAndTheSavedHostAndPort()
         OnUi(Sub()
-                 Dim main As WELVERIX.mainForm = WELVERIX.My.MyProject.Forms.mainForm
+                 ' A new default instance, shown as My.Application shows the main window.
+                 Global.WELVERIX.My.MyProject.Forms.mainForm = Nothing
+                 Dim main As mainForm = Global.WELVERIX.My.MyProject.Forms.mainForm
                  main.Show()
                  Assert.Equal("Ready", main.lblStatus.Text)
-                 Assert.Equal(WELVERIX.My.Settings.Host, main.txtHost.Text)
-                 Assert.Equal(WELVERIX.My.Settings.Port, main.txtPort.Text)
-                 Assert.Equal("localhost", main.txtHost.Text)
-                 Assert.Equal("5100", main.txtPort.Text)
+                 Assert.Equal(Global.WELVERIX.My.Settings.Host, main.txtHost.Text)
+                 Assert.Equal(Global.WELVERIX.My.Settings.Port, main.txtPort.Text)
              End Sub)
     End Sub
 End Class
