@@ -1,5 +1,3 @@
-Imports WELVERIX
-
 ''' <summary>Jobs 2 to 13: the main window against the device stand-in.</summary>
 Public Class MainFormJobsTests
 

@@ -1,5 +1,3 @@
-Imports WELVERIX
-
 Public Class StartTests
 
     <Fact>

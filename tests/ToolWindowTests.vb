@@ -1,5 +1,3 @@
-Imports WELVERIX
-
 ''' <summary>Jobs 14 to 17: the tool windows, opened from the main window.</summary>
 Public Class ToolWindowTests
 
