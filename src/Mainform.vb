@@ -54,6 +54,8 @@ Public Class mainForm
         Try
 
             net_client = New TcpClient
+            ' A reply left partly received by the last connection is not carried into this one.
+            NETbuffer = ""
             ' Lets the "Please wait connection..." text and the progress bar repaint before the
             ' blocking Connect call holds the UI thread.
             Application.DoEvents()
@@ -72,6 +74,7 @@ Public Class mainForm
 
             no_op_state()
         Catch
+            net_client.Close()
             Me.btnDisconnect.Enabled = False
             Me.btnConnect.Enabled = True
             Me.lblStatus.Text = "Connection ERROR!"
@@ -111,6 +114,9 @@ Public Class mainForm
                 If NETbuffer.Substring(NETbuffer.Length - 1) = Chr(4) Then
                     Dim separated_string() As String
                     separated_string = NETbuffer.Split(Chr(4))
+                    ' The buffer is emptied before decoding, so a reply that decode_data fails on
+                    ' is dropped and not decoded again with the next read.
+                    NETbuffer = ""
                     ' Splitting text that ends with Chr(4) always leaves an empty last element, so
                     ' the loop stops at Length - 2. For example, "LPSW_OK" & Chr(4) & "EmoMon" &
                     ' Chr(4) splits into three parts, and only the first two are decoded.
@@ -119,7 +125,6 @@ Public Class mainForm
                         decode_data(separated_string(idx))
 
                     Next
-                    NETbuffer = ""
 
                 End If
             End If
@@ -635,10 +640,15 @@ Public Class mainForm
         If txtMAC.Text <> "" Then
             ' After the dashes are removed, at least 12 hex digits are needed because six bytes
             ' are read. The bytes are sent in decimal, for example "STM_10_27_44_61_78_95".
+            ' Other text, such as colons or fewer digits, shows the same error as an empty field.
             txtMAC.Text = txtMAC.Text.Replace("-", "")
-            Dim mac_address() As Byte = HexToByteArray(txtMAC.Text)
-            Dim new_data As String = "STM_" & mac_address(0).ToString & "_" & mac_address(1).ToString & "_" & mac_address(2).ToString & "_" & mac_address(3).ToString & "_" & mac_address(4).ToString & "_" & mac_address(5).ToString
-            send_net_data(new_data)
+            Try
+                Dim mac_address() As Byte = HexToByteArray(txtMAC.Text)
+                Dim new_data As String = "STM_" & mac_address(0).ToString & "_" & mac_address(1).ToString & "_" & mac_address(2).ToString & "_" & mac_address(3).ToString & "_" & mac_address(4).ToString & "_" & mac_address(5).ToString
+                send_net_data(new_data)
+            Catch
+                lblStatus.Text = "MAC address error"
+            End Try
         Else
             lblStatus.Text = "MAC address error"
         End If

@@ -127,6 +127,8 @@ Public Class MainFormJobsTests
                      fields(idx).Text = ""
                      ClickFor(buttons(idx), errors(idx))
                  Next
+                 main.txtMAC.Text = "0A:1B:2C:3D:4E:5F"
+                 ClickFor(main.btnSendMAC, "MAC address error")
                  Pump(200)
                  Assert.Equal(2, device.Received.Count)
              End Sub)
@@ -243,11 +245,16 @@ Public Class MainFormJobsTests
     <Fact>
     Public Sub RepliesAreFramedAcrossAndWithinReads()
         OnUi(Sub()
-                 ' The first reply arrives in two reads; the next read holds two replies.
+                 ' The first reply arrives in two reads; the next read holds two replies. A reply
+                 ' that lacks its status field is dropped, and the next one is still decoded.
                  PromptAnswers.Enqueue("pw")
-                 Dim main As mainForm = ConnectTo(ServeScript({"LPSW_", "RE" & Chr(4)}, {"LPSW_OK" & Chr(4) & "EmoMon" & Chr(4)}))
+                 Dim main As mainForm = ConnectTo(ServeScript({"LPSW_", "RE" & Chr(4)}, {"LPSW_OK" & Chr(4) & "EmoMon" & Chr(4)},
+                                                              {"SDH" & Chr(4)}, {"SDH_OK" & Chr(4)}))
                  WaitFor(Function() main.lblStatus.Text = "EmonCMS activated!")
                  Assert.Equal({"Password required: Insert device password"}, Dialogs.ToArray())
+                 main.btnSetDhcp.PerformClick()
+                 Pump(500)
+                 ClickFor(main.btnSetDhcp, "DHCP mode set!")
              End Sub)
     End Sub
 End Class
