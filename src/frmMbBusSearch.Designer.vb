@@ -24,7 +24,7 @@ Partial Class frmMbBusSearch
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmMbBusSearch))
         Me.btnClose = New System.Windows.Forms.Button
-        Me.ListBox1 = New System.Windows.Forms.ListBox
+        Me.lstDevices = New System.Windows.Forms.ListBox
         Me.SuspendLayout()
         '
         'btnClose
@@ -36,20 +36,20 @@ Partial Class frmMbBusSearch
         Me.btnClose.Text = "Close"
         Me.btnClose.UseVisualStyleBackColor = True
         '
-        'ListBox1
+        'lstDevices
         '
-        Me.ListBox1.FormattingEnabled = True
-        Me.ListBox1.Location = New System.Drawing.Point(0, 0)
-        Me.ListBox1.Name = "ListBox1"
-        Me.ListBox1.Size = New System.Drawing.Size(256, 238)
-        Me.ListBox1.TabIndex = 1
+        Me.lstDevices.FormattingEnabled = True
+        Me.lstDevices.Location = New System.Drawing.Point(0, 0)
+        Me.lstDevices.Name = "lstDevices"
+        Me.lstDevices.Size = New System.Drawing.Size(256, 238)
+        Me.lstDevices.TabIndex = 1
         '
         'frmMbBusSearch
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(256, 261)
-        Me.Controls.Add(Me.ListBox1)
+        Me.Controls.Add(Me.lstDevices)
         Me.Controls.Add(Me.btnClose)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmMbBusSearch"
@@ -59,5 +59,5 @@ Partial Class frmMbBusSearch
 
     End Sub
     Friend WithEvents btnClose As System.Windows.Forms.Button
-    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents lstDevices As System.Windows.Forms.ListBox
 End Class

@@ -2,7 +2,7 @@ Public Class frmMbBusSearch
 
     Private Sub frmMbBusSearch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Cleared before the scan request so replies never join older entries.
-        ListBox1.Items.Clear()
+        lstDevices.Items.Clear()
         mainForm.send_net_data("SCI")
     End Sub
 
@@ -11,7 +11,7 @@ Public Class frmMbBusSearch
     ''' For example, "12" and "84" list "12 Temperature sensor" and show Wait...(12/254).
     ''' </summary>
     Public Sub add_mb_device(ByVal address As String, ByVal device_code As String)
-        ListBox1.Items.Add(address & " " & decode_type_device(CByte(Val(device_code))))
+        lstDevices.Items.Add(address & " " & decode_type_device(CByte(Val(device_code))))
         btnClose.Enabled = False
         btnClose.Text = "Wait...(" & Val(address) & "/254)"
     End Sub

@@ -8,9 +8,9 @@ Public Class ToolWindowTests
                  Dim main As mainForm = Connect(device)
                  main.btnMbSearch.PerformClick()
                  Dim search As frmMbBusSearch = Global.WELVERIX.My.MyProject.Forms.frmMbBusSearch
-                 WaitFor(Function() search.ListBox1.Items.Count >= 3 AndAlso search.btnClose.Enabled)
+                 WaitFor(Function() search.lstDevices.Items.Count >= 3 AndAlso search.btnClose.Enabled)
                  Assert.Equal("SCI", device.Last)
-                 Assert.Equal({"12 Temperature sensor", "30 2 OUTPUT device", "254 Unknown"}, search.ListBox1.Items.Cast(Of String)().ToArray())
+                 Assert.Equal({"12 Temperature sensor", "30 2 OUTPUT device", "254 Unknown"}, search.lstDevices.Items.Cast(Of String)().ToArray())
                  Assert.Equal("Close", search.btnClose.Text)
                  search.btnClose.PerformClick()
              End Sub)
