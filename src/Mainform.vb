@@ -16,7 +16,7 @@ Public Class mainForm
     ''' </summary>
     Dim init As Boolean
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub mainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblStatus.Text = "Ready"
         ' The designer starts the bar in Marquee style, and this switches it to Blocks at 0.
         no_op_state()
@@ -583,7 +583,7 @@ Public Class mainForm
         Return False
     End Function
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMbSearch.Click
+    Private Sub btnMbSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMbSearch.Click
 
         frmMbBusSearch.Show()
 
@@ -615,7 +615,7 @@ Public Class mainForm
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendGAT.Click
+    Private Sub btnSendGAT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSendGAT.Click
         If txtGat1.Text <> "" And txtGat2.Text <> "" And txtGat3.Text <> "" And txtGat4.Text <> "" Then
             Dim new_data As String = "STG_" & txtGat1.Text & "_" & txtGat2.Text & "_" & txtGat3.Text & "_" & txtGat4.Text
             send_net_data(new_data)
@@ -659,7 +659,7 @@ Public Class mainForm
         send_net_data(new_data)
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetMBTimeout.Click
+    Private Sub btnSetMBTimeout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetMBTimeout.Click
         Dim new_data As String = "SIT_" & nupMbTimeout.Value.ToString
         send_net_data(new_data)
     End Sub
@@ -695,11 +695,11 @@ Public Class mainForm
         send_net_data(new_data)
     End Sub
 
-    Private Sub Button1_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCheckMbDevices.Click
+    Private Sub btnCheckMbDevices_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCheckMbDevices.Click
         frmMbBusCheck.Show()
     End Sub
 
-    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCloseSocket.Click
+    Private Sub btnCloseSocket_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCloseSocket.Click
         Dim new_data As String = "CS"
 
         send_net_data(new_data)
@@ -790,7 +790,7 @@ Public Class mainForm
 
     End Sub
 
-    Private Sub setSCV_Click_3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles setSCV.Click
+    Private Sub setSCV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles setSCV.Click
         ' The command code is the combo text. For example, SCV3 with 1200 sends "SCV3_1200".
         ' nupSCV allows 0 to 65535.
         Dim new_data As String = cmbSCV.Text.ToString & "_" & nupSCV.Value.ToString
