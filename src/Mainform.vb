@@ -100,7 +100,7 @@ Public Class mainForm
 
                 ' Read the data
                 ' store it in a byte buffer
-                Dim Bytes(CInt(net_client.Available - 1)) As Byte
+                Dim Bytes(net_client.Available - 1) As Byte
                 Me.net_stream.Read(Bytes, 0, Bytes.Length)
 
                 ' Convert the byte buffer to a string
@@ -793,7 +793,7 @@ Public Class mainForm
     Private Sub setSCV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles setSCV.Click
         ' The command code is the combo text. For example, SCV3 with 1200 sends "SCV3_1200".
         ' nupSCV allows 0 to 65535.
-        Dim new_data As String = cmbSCV.Text.ToString & "_" & nupSCV.Value.ToString
+        Dim new_data As String = cmbSCV.Text & "_" & nupSCV.Value.ToString
         send_net_data(new_data)
 
     End Sub
